@@ -15,20 +15,20 @@ Partial Public Class color1
         ' ElseIf stops at the first match, so only one step runs per tick. With four separate If
         ' blocks, a Maroon button would pass through every colour in one tick and end back on
         ' Maroon, so it would never visibly change.
-        If red.BackColor = Color.Maroon Then
+        If red.BackColor = System.Drawing.Color.Maroon Then
             ' Color equality compares more than the ARGB value. A colour built with Color.FromArgb
             ' from the same components as Maroon does not equal Color.Maroon. If red starts on any
             ' colour other than these four named ones, no branch matches and it keeps that colour
             ' on every tick.
-            red.BackColor = Color.SkyBlue
-        ElseIf red.BackColor = Color.SkyBlue Then
-            red.BackColor = Color.Khaki
-        ElseIf red.BackColor = Color.Khaki Then
-            red.BackColor = Color.HotPink
-        ElseIf red.BackColor = Color.HotPink Then
+            red.BackColor = System.Drawing.Color.SkyBlue
+        ElseIf red.BackColor = System.Drawing.Color.SkyBlue Then
+            red.BackColor = System.Drawing.Color.Khaki
+        ElseIf red.BackColor = System.Drawing.Color.Khaki Then
+            red.BackColor = System.Drawing.Color.HotPink
+        ElseIf red.BackColor = System.Drawing.Color.HotPink Then
             ' This closes the ring. The colour set here must be one the first test checks, or the
             ' cycle stops after HotPink.
-            red.BackColor = Color.Maroon
+            red.BackColor = System.Drawing.Color.Maroon
         End If
     End Sub
 

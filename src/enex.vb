@@ -114,7 +114,7 @@ Public Class enex
             PictureBox10.Visible = False
             PictureBox5.Visible = False
             rexittxt.Visible = False
-            roatation = 0
+            roatation = 180
         ElseIf rexit.SelectedIndex = 1 Then
             PictureBox8.Visible = False
             PictureBox7.Visible = True
@@ -128,7 +128,7 @@ Public Class enex
             PictureBox10.Visible = True
             PictureBox5.Visible = False
             rexittxt.Visible = False
-            roatation = 180
+            roatation = 0
         ElseIf rexit.SelectedIndex = 3 Then
             PictureBox8.Visible = False
             PictureBox7.Visible = False
