@@ -40,6 +40,7 @@ Public Class MainWindowTests
                    Assert.True(Ui.Forms.grge.Visible)
                    Assert.True(Ui.Forms.zone.Visible)
                    Assert.True(Ui.Forms.Vehiclesp.Visible)
+                   Assert.False(Ui.Forms.enex.Retr.Enabled)
                End Sub)
     End Sub
 

@@ -74,4 +74,11 @@ Module Ui
         Answering(Sub() Forms.iplmain.MenuItem2.PerformClick(), DialogResult.OK)
         Return path
     End Function
+
+    ''' <summary>
+    ''' Double-clicks a control, as the mouse would.
+    ''' </summary>
+    Sub DoubleClick(ByVal target As Control)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
+    End Sub
 End Module
