@@ -1,8 +1,9 @@
 ''' <summary>
 ''' The main window's editor, mText1: a RichTextBox that behaves under Mono as it does on Windows,
 ''' where the makers' line handling relies on it. Every line break set through Text or
-''' SelectedText, CR, LF or CRLF, is kept as a single LF, and every SelectionLength that is set
-''' takes effect, even one equal to the last length set.
+''' SelectedText, CR, LF or CRLF, is kept as a single LF; every SelectionLength that is set
+''' takes effect, even one equal to the last length set; and the lines below a replaced selection
+''' are painted anew.
 ''' </summary>
 Public Class IplTextBox
     Inherits System.Windows.Forms.RichTextBox
@@ -22,6 +23,7 @@ Public Class IplTextBox
         End Get
         Set(ByVal value As String)
             MyBase.SelectedText = LineBreaks(value)
+            Invalidate()
         End Set
     End Property
 

@@ -37,16 +37,14 @@ Friend Module Palette
             swatches(n).TabIndex = n
             form.Controls.Add(swatches(n))
         Next
-        Dim bottom As Integer = 16 + (swatches.Length + Columns - 1) \ Columns * Side
+        Dim bottom As Integer = 16 + ((swatches.Length + Columns - 1) \ Columns) * Side
         red.Name = "red"
         red.FlatStyle = FlatStyle.Flat
         red.BackColor = System.Drawing.Color.Maroon
-        red.ForeColor = System.Drawing.Color.White
         red.Text = "-1"
         red.Location = New Point(8, bottom)
         red.Size = New Size(Columns * Side, Side)
         red.TabIndex = swatches.Length
         form.Controls.Add(red)
-        form.ClientSize = New Size(16 + Columns * Side, bottom + Side + 8)
     End Sub
 End Module
