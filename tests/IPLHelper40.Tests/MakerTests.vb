@@ -58,7 +58,7 @@ Public Class MakerTests
                    maker.Show()
                    maker.lst.Items.Add("1, 2, 3, 0, 4, 5, 2, 6, 7, 9, 0, 10, 11, n, 25, 12, 13, 14")
                    maker.lst.SelectedIndex = 0
-                   Ui.DoubleClick(maker.lst)
+                   Ui.Raise(maker.lst, "OnDoubleClick")
                    Assert.Equal(1, maker.lst.Items.Count)
                    Assert.Equal("0", maker.rexit.Text)
                    maker.timeof.Text = "15"
@@ -79,7 +79,7 @@ Public Class MakerTests
                    maker.Show()
                    maker.lst.Items.Add("1,2,3,4,5,6,7,8,4,16,g")
                    maker.lst.SelectedIndex = 0
-                   Ui.DoubleClick(maker.lst)
+                   Ui.Raise(maker.lst, "OnDoubleClick")
                    Assert.Equal(2, maker.typed.SelectedIndex)
                    Assert.Equal(2, maker.typeg.SelectedIndex)
                    maker.grgename.Text = "h"

@@ -47,15 +47,14 @@ Public Class PaletteTests
         Ui.Run(Sub()
                    Dim palette = Ui.Forms.color1
                    palette.Timer1.Stop()
-                   Dim tick = Sub() GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(palette.Timer1, {EventArgs.Empty})
                    Dim seen As New List(Of System.Drawing.Color) From {palette.red.BackColor}
                    For i As Integer = 1 To 4
-                       tick()
+                       Ui.Raise(palette.Timer1, "OnTick")
                        seen.Add(palette.red.BackColor)
                    Next
                    Assert.Equal({System.Drawing.Color.Maroon, System.Drawing.Color.SkyBlue, System.Drawing.Color.Khaki, System.Drawing.Color.HotPink, System.Drawing.Color.Maroon}, seen)
                    palette.red.BackColor = System.Drawing.Color.Red
-                   tick()
+                   Ui.Raise(palette.Timer1, "OnTick")
                    Assert.Equal(System.Drawing.Color.Red, palette.red.BackColor)
                End Sub)
     End Sub

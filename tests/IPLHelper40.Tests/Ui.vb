@@ -76,9 +76,10 @@ Module Ui
     End Function
 
     ''' <summary>
-    ''' Double-clicks a control, as the mouse would.
+    ''' Raises an event of a control or timer through its protected On method, as a double-click of
+    ''' the mouse or a tick of the clock would.
     ''' </summary>
-    Sub DoubleClick(ByVal target As Control)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
+    Sub Raise(ByVal target As Object, ByVal onEvent As String)
+        target.GetType().GetMethod(onEvent, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, {EventArgs.Empty})
     End Sub
 End Module
