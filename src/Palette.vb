@@ -46,5 +46,6 @@ Friend Module Palette
         red.Size = New Size(Columns * Side, Side)
         red.TabIndex = swatches.Length
         form.Controls.Add(red)
+        form.ClientSize = New Size(16 + Columns * Side, bottom + Side + 8)
     End Sub
 End Module

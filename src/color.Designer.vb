@@ -69,7 +69,6 @@
         '
         'color
         '
-        Me.ClientSize = New System.Drawing.Size(400, 240)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "color"
         Me.Text = "Primary Colour"

@@ -69,7 +69,6 @@
         '
         'color1
         '
-        Me.ClientSize = New System.Drawing.Size(400, 240)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "color1"
         Me.Text = "Secondary Colour"
