@@ -24,16 +24,16 @@ Public Class enex
     ''' </summary>
     Private Sub enex_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        If InStr(iplmain.mText1.Text, "enex") Then
+        If Array.Exists(iplmain.mText1.Lines, Function(l) l.Trim().ToLower() = "enex") Then
             Dim I As Integer
             Dim s As String
             For I = 0 To iplmain.mText1.Lines.Length - 1
                 s = iplmain.mText1.Lines(I)
-                ' Each line equal to "enex", ignoring case and surrounding spaces, is replaced by
-                ' the header plus the whole list. The "end" line below it is left in place.
+                ' The first line equal to "enex", ignoring case and surrounding spaces, is replaced
+                ' by the header plus the whole list. The "end" line below it is left in place.
                 If s.Trim().ToLower() = "enex" Then
                     iplmain.mText1.SelectionStart = iplmain.mText1.GetFirstCharIndexFromLine(I)
-                    iplmain.mText1.SelectionLength = s.Trim().Length
+                    iplmain.mText1.SelectionLength = s.Length
                     Dim mText, nText As String
                     mText = ""
                     nText = ""
@@ -59,10 +59,11 @@ Public Class enex
                         mText = "enex" + vbCr + nText
                     End If
                     iplmain.mText1.SelectedText = mText
+                    Exit For
                 End If
             Next
         Else
-            ' With no "enex" text at all, a new block with its own "end" line is appended at the
+            ' With no "enex" line at all, a new block with its own "end" line is appended at the
             ' end of the main text.
             Dim s1, mText As String
             s1 = ""
@@ -77,12 +78,15 @@ Public Class enex
             If Button7.Text = "OK" Then
                 mText = mText + vbLf + result.Text
             End If
-            ' With an empty list, an empty block is appended: "enex", vbCr, "end", vbCr.
-            If lst.Items.Count = 0 Then
+            ' With an empty list and no pending edit, an empty block is appended: "enex", vbCr,
+            ' "end", vbCr.
+            If mText = "" Then
                 s1 = "enex" + vbCr + "end" + vbCr
             Else
                 s1 = "enex" + vbCr + mText + vbCr + "end" + vbCr
             End If
+            ' A last line without a line break would otherwise run into the new "enex" line.
+            If iplmain.mText1.Text <> "" And Not iplmain.mText1.Text.EndsWith(vbLf) Then s1 = vbCr + s1
             iplmain.mText1.Text += s1
         End If
     End Sub
@@ -296,143 +300,148 @@ Public Class enex
 
     ''' <summary>
     ''' Only loads the selected line into the boxes. The line stays in lst and Button7 stays in "Add
-    ''' Line" mode, so adding it afterwards produces a second copy.
+    ''' Line" mode, so adding it afterwards produces a second copy. A line still being edited first
+    ''' goes back into lst as OK would.
     ''' </summary>
     Private Sub lst_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst.DoubleClick
+        If Button7.Text = "OK" Then Button5_Click(sender, e)
         chk = True
         Dim I, J As Integer
         Dim s As String
         Dim s1 As Integer
         Dim z As String
         Dim k As Integer
-        result.Text = lst.SelectedItem
-        s = Len(result.Text)
-        For I = 1 To s
-            z = Mid(result.Text, I, 1)
-            If z = "," Then
-                If J = 0 Then
-                    ' Every field is cut at its commas. Example for "10, 20, 30": the first comma
-                    ' at I=3 gives xcord "10" and k=4. The next comma at I=7 gives Mid(..., 4, 3)
-                    ' = " 20", trimmed to "20". The first field is not trimmed, so a leading space
-                    ' in the line stays in xcord.
-                    xcord.Text = Mid(result.Text, 1, I - 1)
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 1 Then
-                    s1 = I - k
-                    ycord.Text = Mid(result.Text, k, s1)
-                    ycord.Text = ycord.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 2 Then
-                    s1 = I - k
-                    zcord.Text = Mid(result.Text, k, s1)
-                    zcord.Text = zcord.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 3 Then
-                    s1 = I - k
-                    renttxt.Text = Mid(result.Text, k, s1)
-                    renttxt.Text = renttxt.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 4 Then
-                    s1 = I - k
-                    radentx.Text = Mid(result.Text, k, s1)
-                    radentx.Text = radentx.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 5 Then
-                    s1 = I - k
-                    radenty.Text = Mid(result.Text, k, s1)
-                    radenty.Text = radenty.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 6 Then
-                    ' The seventh field is skipped. Every rebuild writes a fixed 8 there, so any
-                    ' other value in an imported line is replaced once a field changes.
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 7 Then
-                    s1 = I - k
-                    xcord1.Text = Mid(result.Text, k, s1)
-                    xcord1.Text = xcord1.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 8 Then
-                    s1 = I - k
-                    ycord1.Text = Mid(result.Text, k, s1)
-                    ycord1.Text = ycord1.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 9 Then
-                    s1 = I - k
-                    zcord1.Text = Mid(result.Text, k, s1)
-                    zcord1.Text = zcord1.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 10 Then
-                    s1 = I - k
-                    ' rotex is an Integer, so this text is converted implicitly, and a non-numeric
-                    ' rotation field raises an exception here. Unlike bedit_Click, this method has
-                    ' no Try.
-                    rotex = Mid(result.Text, k, s1)
-                    roationex()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 11 Then
-                    s1 = I - k
-                    tno.Text = Mid(result.Text, k, s1)
-                    tno.Text = tno.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 12 Then
-                    s1 = I - k
-                    type.Text = Mid(result.Text, k, s1)
-                    type.Text = type.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 13 Then
-                    s1 = I - k
-                    nme.Text = Mid(result.Text, k, s1)
-                    nme.Text = nme.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 14 Then
-                    s1 = I - k
-                    ' Same implicit Integer conversion as rotex. enxe only changes sky when the
-                    ' number is one of its known ids.
-                    enx = Mid(result.Text, k, s1)
-                    enxe()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 15 Then
-                    s1 = I - k
-                    flag.Text = Mid(result.Text, k, s1)
-                    flag.Text = flag.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                ElseIf J = 16 Then
-                    s1 = I - k
-                    timeon.Text = Mid(result.Text, k, s1)
-                    timeon.Text = timeon.Text.Trim()
-                    k = I + 1
-                    J = J + 1
+        Try
+            result.Text = lst.SelectedItem
+            s = Len(result.Text)
+            For I = 1 To s
+                z = Mid(result.Text, I, 1)
+                If z = "," Then
+                    If J = 0 Then
+                        ' Every field is cut at its commas. Example for "10, 20, 30": the first comma
+                        ' at I=3 gives xcord "10" and k=4. The next comma at I=7 gives Mid(..., 4, 3)
+                        ' = " 20", trimmed to "20". The first field is not trimmed, so a leading space
+                        ' in the line stays in xcord.
+                        xcord.Text = Mid(result.Text, 1, I - 1)
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 1 Then
+                        s1 = I - k
+                        ycord.Text = Mid(result.Text, k, s1)
+                        ycord.Text = ycord.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 2 Then
+                        s1 = I - k
+                        zcord.Text = Mid(result.Text, k, s1)
+                        zcord.Text = zcord.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 3 Then
+                        s1 = I - k
+                        renttxt.Text = Mid(result.Text, k, s1)
+                        renttxt.Text = renttxt.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 4 Then
+                        s1 = I - k
+                        radentx.Text = Mid(result.Text, k, s1)
+                        radentx.Text = radentx.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 5 Then
+                        s1 = I - k
+                        radenty.Text = Mid(result.Text, k, s1)
+                        radenty.Text = radenty.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 6 Then
+                        ' The seventh field is skipped. Every rebuild writes a fixed 8 there, so any
+                        ' other value in an imported line is replaced once a field changes.
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 7 Then
+                        s1 = I - k
+                        xcord1.Text = Mid(result.Text, k, s1)
+                        xcord1.Text = xcord1.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 8 Then
+                        s1 = I - k
+                        ycord1.Text = Mid(result.Text, k, s1)
+                        ycord1.Text = ycord1.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 9 Then
+                        s1 = I - k
+                        zcord1.Text = Mid(result.Text, k, s1)
+                        zcord1.Text = zcord1.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 10 Then
+                        s1 = I - k
+                        ' rotex is an Integer, so this text is converted implicitly, and a non-numeric
+                        ' rotation field raises an exception here, caught below as in bedit_Click.
+                        rotex = Mid(result.Text, k, s1)
+                        roationex()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 11 Then
+                        s1 = I - k
+                        tno.Text = Mid(result.Text, k, s1)
+                        tno.Text = tno.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 12 Then
+                        s1 = I - k
+                        type.Text = Mid(result.Text, k, s1)
+                        type.Text = type.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 13 Then
+                        s1 = I - k
+                        nme.Text = Mid(result.Text, k, s1)
+                        nme.Text = nme.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 14 Then
+                        s1 = I - k
+                        ' Same implicit Integer conversion as rotex. enxe only changes sky when the
+                        ' number is one of its known ids.
+                        enx = Mid(result.Text, k, s1)
+                        enxe()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 15 Then
+                        s1 = I - k
+                        flag.Text = Mid(result.Text, k, s1)
+                        flag.Text = flag.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    ElseIf J = 16 Then
+                        s1 = I - k
+                        timeon.Text = Mid(result.Text, k, s1)
+                        timeon.Text = timeon.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    End If
+                    ' This is a separate If, not another ElseIf, so it runs in the same pass that
+                    ' raised J to 17. The text after the 17th comma becomes timeof. Example: 17th
+                    ' comma at I=50 with s=53 gives Mid(..., 51, 3) = " 24", trimmed to "24". Any
+                    ' further commas end up inside timeof. A line with fewer commas leaves the later
+                    ' boxes holding their previous values.
+                    If J = 17 Then
+                        s1 = s - I
+                        timeof.Text = Mid(result.Text, k, s1)
+                        timeof.Text = timeof.Text.Trim()
+                        k = I + 1
+                        J = J + 1
+                    End If
                 End If
-                ' This is a separate If, not another ElseIf, so it runs in the same pass that
-                ' raised J to 17. The text after the 17th comma becomes timeof. Example: 17th
-                ' comma at I=50 with s=53 gives Mid(..., 51, 3) = " 24", trimmed to "24". Any
-                ' further commas end up inside timeof. A line with fewer commas leaves the later
-                ' boxes holding their previous values.
-                If J = 17 Then
-                    s1 = s - I
-                    timeof.Text = Mid(result.Text, k, s1)
-                    timeof.Text = timeof.Text.Trim()
-                    k = I + 1
-                    J = J + 1
-                End If
-            End If
-        Next
+            Next
+        Catch
+            MsgBox("IPL Contains some other characters like '#' or any.Please remove it then use.", MsgBoxStyle.OkOnly)
+        End Try
         ' result.Text still holds the list line exactly as it was until a box is edited.
         chk = False
     End Sub
@@ -726,7 +735,8 @@ Public Class enex
         Else
             ' Any value other than 0, 90, 180 or 270 selects "Other" and shows the number in
             ' rexittxt. This runs while chk is True, so rexittxt_TextChanged does not rebuild the
-            ' line here.
+            ' line here, nor store the value; roatation is set here instead.
+            roatation = rotex
             rexit.SelectedIndex = 4
             PictureBox5.Visible = False
             PictureBox10.Visible = False

@@ -24,9 +24,9 @@ Public Class grge
     Private Sub grge_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
 
-        ' This is a plain substring test that only picks the branch. Below, a line must read
-        ' exactly "grge", ignoring case and surrounding spaces, to be replaced.
-        If InStr(iplmain.mText1.Text, "grge") Then
+        ' The branch is picked by the same test that finds the line to replace: a line must read
+        ' exactly "grge", ignoring case and surrounding spaces.
+        If Array.Exists(iplmain.mText1.Lines, Function(l) l.Trim.ToLower = "grge") Then
 
 
             For i = 0 To iplmain.mText1.Lines.Length - 1
@@ -35,7 +35,7 @@ Public Class grge
                 If txt.Trim.ToLower = "grge" Then
                     iplmain.mText1.SelectionStart = iplmain.mText1.GetFirstCharIndexFromLine(i)
                     ' select the whole line length
-                    iplmain.mText1.SelectionLength = txt.Trim.Length
+                    iplmain.mText1.SelectionLength = txt.Length
 
                     Dim gta As String = ""
                     Dim gtam As String = ""
@@ -65,6 +65,8 @@ Public Class grge
                     End If
 
                     iplmain.mText1.SelectedText = gta
+                    ' Only the first grge line gets the list.
+                    Exit For
                 End If
             Next
         Else
@@ -86,12 +88,14 @@ Public Class grge
             End If
 
 
-            ' With an empty list only the header and end lines are appended.
-            If lst.Items.Count = 0 Then
+            ' With an empty list and no pending edit only the header and end lines are appended.
+            If gtam = "" Then
                 gta = "grge" + vbCr + "end" + vbCr
             Else
                 gta = "grge" + vbCr + gtam + vbCr + "end" + vbCr
             End If
+            ' A last line without a line break would otherwise run into the new grge line.
+            If iplmain.mText1.Text <> "" And Not iplmain.mText1.Text.EndsWith(vbLf) Then gta = vbCr + gta
             ' With no grge section in the editor, a whole new section goes at the end of the text.
             iplmain.mText1.Text += gta
         End If
@@ -314,79 +318,87 @@ Public Class grge
         Dim x As Integer
         Dim c As Integer
         Dim count As Integer
+        ' A line still being edited goes back into the list as OK would, before result is
+        ' overwritten.
+        If Button7.Text = "OK" Then Button7_Click(sender, e)
         chk = True
         ' Unlike Edit, this loads the line without removing it, so Add Line afterwards appends a
         ' copy.
-        result.Text = lst.SelectedItem
-        Dim l As String = Len(result.Text)
-        Dim pos As Integer
-        For pos = 1 To l
+        Try
+            result.Text = lst.SelectedItem
+            Dim l As String = Len(result.Text)
+            Dim pos As Integer
+            For pos = 1 To l
 
-            Dim c1 As String = Mid(result.Text, pos, 1)
+                Dim c1 As String = Mid(result.Text, pos, 1)
 
 
-            If c1 = "," Then
-                If count = 0 Then
-                    xcord1.Text = Mid(result.Text, 1, pos - 1)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 1 Then
-                    c = pos - x
-                    ycord1.Text = Mid(result.Text, x, c)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 2 Then
-                    c = pos - x
-                    zcord1.Text = Mid(result.Text, x, c)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 3 Then
-                    c = pos - x
-                    xcord2.Text = Mid(result.Text, x, c)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 4 Then
-                    c = pos - x
-                    ycord2.Text = Mid(result.Text, x, c)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 5 Then
-                    c = pos - x
-                    xcord.Text = Mid(result.Text, x, c)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 6 Then
-                    c = pos - x
-                    ycord.Text = Mid(result.Text, x, c)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 7 Then
-                    c = pos - x
-                    zcord.Text = Mid(result.Text, x, c)
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 8 Then
-                    c = pos - x
-                    typd = Mid(result.Text, x, c)
-                    typdf()
-                    x = pos + 1
-                    count = count + 1
-                ElseIf count = 9 Then
-                    c = pos - x
-                    typg = Mid(result.Text, x, c)
-                    typgf()
-                    x = pos + 1
-                    count = count + 1
+                If c1 = "," Then
+                    If count = 0 Then
+                        xcord1.Text = Mid(result.Text, 1, pos - 1)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 1 Then
+                        c = pos - x
+                        ycord1.Text = Mid(result.Text, x, c)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 2 Then
+                        c = pos - x
+                        zcord1.Text = Mid(result.Text, x, c)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 3 Then
+                        c = pos - x
+                        xcord2.Text = Mid(result.Text, x, c)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 4 Then
+                        c = pos - x
+                        ycord2.Text = Mid(result.Text, x, c)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 5 Then
+                        c = pos - x
+                        xcord.Text = Mid(result.Text, x, c)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 6 Then
+                        c = pos - x
+                        ycord.Text = Mid(result.Text, x, c)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 7 Then
+                        c = pos - x
+                        zcord.Text = Mid(result.Text, x, c)
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 8 Then
+                        c = pos - x
+                        ' A non-numeric code throws here, caught below as in bedit_Click.
+                        typd = Mid(result.Text, x, c)
+                        typdf()
+                        x = pos + 1
+                        count = count + 1
+                    ElseIf count = 9 Then
+                        c = pos - x
+                        typg = Mid(result.Text, x, c)
+                        typgf()
+                        x = pos + 1
+                        count = count + 1
+                    End If
+
+                    If count = 10 Then
+                        c = l - pos
+                        grgename.Text = Mid(result.Text, x, c)
+                        grgename.Text = grgename.Text.Trim
+
+                    End If
                 End If
-
-                If count = 10 Then
-                    c = l - pos
-                    grgename.Text = Mid(result.Text, x, c)
-                    grgename.Text = grgename.Text.Trim
-
-                End If
-            End If
-        Next
+            Next
+        Catch
+            MsgBox("IPL Contains some other characters like '#' or any.Please remove it then use.")
+        End Try
         chk = False
     End Sub
 

@@ -9,6 +9,35 @@ Public Class MakerTests
         bedit.PerformClick()
     End Sub
 
+    ''' <summary>
+    ''' Shows a maker, names its line "a", adds it with Add Line and takes the list's first line to
+    ''' edit; returns that line.
+    ''' </summary>
+    Private Shared Function AddAndEdit(ByVal maker As Form, ByVal name As TextBox, ByVal result As TextBox, ByVal add As Button, ByVal lst As ListBox, ByVal bedit As Button) As String
+        maker.Show()
+        name.Text = "a"
+        add.PerformClick()
+        lst.SelectedIndex = 0
+        bedit.PerformClick()
+        Return result.Text
+    End Function
+
+    ''' <summary>
+    ''' Adds a line twice, takes the first copy out to edit, renames it and double-clicks the other;
+    ''' the edited line must stay in the list.
+    ''' </summary>
+    Private Shared Sub DoubleClickDuringAnEdit(ByVal maker As Form, ByVal name As TextBox, ByVal result As TextBox, ByVal add As Button, ByVal lst As ListBox, ByVal bedit As Button)
+        maker.Show()
+        name.Text = "a"
+        add.PerformClick()
+        AddAndEdit(maker, name, result, add, lst, bedit)
+        name.Text = "h"
+        Dim edited As String = result.Text
+        lst.SelectedIndex = 0
+        Ui.Raise(lst, "OnDoubleClick")
+        Assert.Contains(edited, lst.Items.Cast(Of String)())
+    End Sub
+
     <Fact>
     Public Sub EnexRetrieveEditOkAndCloseWritesTheEditedLine()
         Ui.Run(Sub()
@@ -69,6 +98,11 @@ Public Class MakerTests
                    maker.rexit.SelectedIndex = 4
                    maker.rexittxt.Text = "45"
                    Assert.Equal("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 45, 10, 11, n, 29, 12, 13, 15", maker.result.Text)
+                   maker.lst.Items.Add("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 60, 10, 11, n, 29, 12, 13, 14")
+                   maker.lst.SelectedIndex = 1
+                   Ui.Raise(maker.lst, "OnDoubleClick")
+                   maker.timeof.Text = "16"
+                   Assert.Equal("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 60, 10, 11, n, 29, 12, 13, 16", maker.result.Text)
                End Sub)
     End Sub
 
@@ -129,6 +163,73 @@ Public Class MakerTests
                    RetrieveAndEdit(maker, maker.Retr, maker.lst, maker.bedit)
                    maker.Close()
                    Assert.Equal({"grge", "1,2,3,4,5,6,7,8,1,2,g", "end", ""}, Ui.Forms.iplmain.mText1.Lines)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingDuringAnEditWithoutItsSectionAppendsTheLine()
+        Ui.Run(Sub()
+                   Ui.OpenIpl("inst" & vbCrLf & "end" & vbCrLf)
+                   Dim enex = Ui.Forms.enex
+                   Dim enexLine As String = AddAndEdit(enex, enex.nme, enex.result, enex.Button7, enex.lst, enex.bedit)
+                   enex.Close()
+                   Dim grge = Ui.Forms.grge
+                   Dim grgeLine As String = AddAndEdit(grge, grge.grgename, grge.result, grge.Button7, grge.lst, grge.bedit)
+                   grge.Close()
+                   Dim zone = Ui.Forms.zone
+                   Dim zoneLine As String = AddAndEdit(zone, zone.cusname, zone.result, zone.Button7, zone.lst, zone.bedit)
+                   zone.Close()
+                   Assert.Equal({"inst", "end", "enex", enexLine, "end", "grge", grgeLine, "end", "zone", zoneLine, "end", ""}, Ui.Forms.iplmain.mText1.Lines)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ZoneWriteBackTakesOnlyAWholeMarkerLine()
+        Ui.Run(Sub()
+                   Ui.OpenIpl("  zone" & vbCrLf & "a, 0, 1, 2, 3, 4, 5, 6, 1, b" & vbCrLf & "end" & vbCrLf)
+                   Dim maker = Ui.Forms.zone
+                   maker.Show()
+                   Ui.Answering(Sub() maker.Retr.PerformClick(), DialogResult.OK)
+                   maker.Close()
+                   Assert.Equal({"zone", "a, 0, 1, 2, 3, 4, 5, 6, 1, b", "end", ""}, Ui.Forms.iplmain.mText1.Lines)
+                   Ui.OpenIpl("inst" & vbCrLf & "1, ozone" & vbCrLf & "end")
+                   maker = Ui.Forms.zone
+                   maker.Show()
+                   maker.lst.Items.Add("a, 0, 1, 2, 3, 4, 5, 6, 1, b")
+                   maker.Close()
+                   Assert.Equal({"inst", "1, ozone", "end", "zone", "a, 0, 1, 2, 3, 4, 5, 6, 1, b", "end", ""}, Ui.Forms.iplmain.mText1.Lines)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickDuringAnEditKeepsTheEditedLine()
+        Ui.Run(Sub()
+                   Dim enex = Ui.Forms.enex
+                   DoubleClickDuringAnEdit(enex, enex.nme, enex.result, enex.Button7, enex.lst, enex.bedit)
+                   Dim grge = Ui.Forms.grge
+                   DoubleClickDuringAnEdit(grge, grge.grgename, grge.result, grge.Button7, grge.lst, grge.bedit)
+                   Dim zone = Ui.Forms.zone
+                   DoubleClickDuringAnEdit(zone, zone.cusname, zone.result, zone.Button7, zone.lst, zone.bedit)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickOnANonNumericCodeShowsTheMessageAndKeepsRebuilding()
+        Ui.Run(Sub()
+                   Dim garage = Ui.Forms.grge
+                   garage.Show()
+                   garage.lst.Items.Add("1,2,3,4,5,6,7,8,x,2,g")
+                   garage.lst.SelectedIndex = 0
+                   Assert.Single(Ui.Answering(Sub() Ui.Raise(garage.lst, "OnDoubleClick"), DialogResult.OK))
+                   garage.grgename.Text = "h"
+                   Assert.StartsWith("1, 2, 3, ", garage.result.Text)
+                   Dim maker = Ui.Forms.enex
+                   maker.Show()
+                   maker.lst.Items.Add("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, x, 10, 11, n, 29, 12, 13, 14")
+                   maker.lst.SelectedIndex = 0
+                   Assert.Single(Ui.Answering(Sub() Ui.Raise(maker.lst, "OnDoubleClick"), DialogResult.OK))
+                   maker.nme.Text = "m"
+                   Assert.StartsWith("1, 2, 3, 0, 4, 5, 8, ", maker.result.Text)
                End Sub)
     End Sub
 
