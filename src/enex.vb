@@ -655,7 +655,8 @@ Public Class enex
     ''' Inverse of the table in sky_SelectedIndexChanged: enx 29 selects index 1, and index 1 gives
     ''' skyid 29. Both tables must change together. Because sky is Sorted, indices follow the
     ''' alphabetical order of the labels, and a new label shifts every later index. Setting
-    ''' SelectedIndex raises sky_SelectedIndexChanged, which sets skyid.
+    ''' SelectedIndex raises sky_SelectedIndexChanged, which sets skyid. A code with no label keeps
+    ''' the selection as it is and is stored in skyid here.
     ''' </summary>
     Sub enxe()
         If enx = 2 Then
@@ -696,6 +697,8 @@ Public Class enex
             sky.SelectedIndex = 17
         ElseIf enx = 5 Then
             sky.SelectedIndex = 18
+        Else
+            skyid = enx
         End If
     End Sub
     ''' <summary>

@@ -268,7 +268,7 @@ Public Class grge
 
     Sub typdf()
         ' This is the inverse of the index-to-code mapping in typed_SelectedIndexChanged. Any
-        ' other code leaves the current selection as it is.
+        ' other code leaves the current selection as it is and is stored in typedoor here.
         If typd = 1 Then
             typed.SelectedIndex = 0
         ElseIf typd = 2 Then
@@ -277,18 +277,22 @@ Public Class grge
             typed.SelectedIndex = 2
         ElseIf typd = 5 Then
             typed.SelectedIndex = 3
+        Else
+            typedoor = typd
         End If
     End Sub
 
     Sub typgf()
         ' This is the inverse of typeg_SelectedIndexChanged (index 0, 1, 2 to codes 2, 5, 16).
-        ' Other codes leave the selection unchanged.
+        ' Other codes leave the selection unchanged and are stored in typegrge here.
         If typg = 2 Then
             typeg.SelectedIndex = 0
         ElseIf typg = 5 Then
             typeg.SelectedIndex = 1
         ElseIf typg = 16 Then
             typeg.SelectedIndex = 2
+        Else
+            typegrge = typg
         End If
     End Sub
 

@@ -98,11 +98,11 @@ Public Class MakerTests
                    maker.rexit.SelectedIndex = 4
                    maker.rexittxt.Text = "45"
                    Assert.Equal("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 45, 10, 11, n, 29, 12, 13, 15", maker.result.Text)
-                   maker.lst.Items.Add("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 60, 10, 11, n, 29, 12, 13, 14")
+                   maker.lst.Items.Add("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 60, 10, 11, n, 3, 12, 13, 14")
                    maker.lst.SelectedIndex = 1
                    Ui.Raise(maker.lst, "OnDoubleClick")
                    maker.timeof.Text = "16"
-                   Assert.Equal("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 60, 10, 11, n, 29, 12, 13, 16", maker.result.Text)
+                   Assert.Equal("1, 2, 3, 0, 4, 5, 8, 6, 7, 9, 60, 10, 11, n, 3, 12, 13, 16", maker.result.Text)
                End Sub)
     End Sub
 
@@ -121,6 +121,11 @@ Public Class MakerTests
                    maker.typed.SelectedIndex = 0
                    maker.typeg.SelectedIndex = 1
                    Assert.Equal("1, 2, 3, 4, 5, 6, 7, 8, 1, 5, h", maker.result.Text)
+                   maker.lst.Items.Add("1,2,3,4,5,6,7,8,3,24,g")
+                   maker.lst.SelectedIndex = 1
+                   Ui.Raise(maker.lst, "OnDoubleClick")
+                   maker.grgename.Text = "h"
+                   Assert.Equal("1, 2, 3, 4, 5, 6, 7, 8, 3, 24, h", maker.result.Text)
                End Sub)
     End Sub
 
