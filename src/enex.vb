@@ -516,7 +516,7 @@ Public Class enex
         chk = True
         Try
             If lst.SelectedItem = "" Then
-                MsgBox("Please Select Line First.", MsgBoxStyle.MsgBoxHelp)
+                MsgBox("Please Select Line First.", MsgBoxStyle.Information)
             Else
                 Dim I, J As Integer
                 Dim s As String

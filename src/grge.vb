@@ -169,7 +169,7 @@ Public Class grge
             ' With no selection SelectedItem is Nothing, and VB's = treats Nothing as equal to "",
             ' so this covers both cases.
             If lst.SelectedItem = "" Then
-                MsgBox("Please Select Line First.", MsgBoxStyle.MsgBoxHelp)
+                MsgBox("Please Select Line First.", MsgBoxStyle.Information)
             Else
                 result.Text = lst.SelectedItem
                 Dim l As String = Len(result.Text)
