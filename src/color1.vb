@@ -11,7 +11,7 @@ Partial Public Class color1
     ''' Each tick moves red one step around a fixed ring: Maroon, SkyBlue, Khaki, HotPink, then back
     ''' to Maroon, so one full cycle takes four ticks.
     ''' </summary>
-    Private Sub Timer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' ElseIf stops at the first match, so only one step runs per tick. With four separate If
         ' blocks, a Maroon button would pass through every colour in one tick and end back on
         ' Maroon, so it would never visibly change.

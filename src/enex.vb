@@ -111,7 +111,7 @@ Public Class enex
     ''' written. "Other" (index 4) leaves roatation as it is, and rexittxt_TextChanged sets it
     ''' instead.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rexit.SelectedIndexChanged
+    Private Sub rexit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rexit.SelectedIndexChanged
         If rexit.SelectedIndex = 2 Then
             PictureBox8.Visible = True
             PictureBox7.Visible = False
@@ -252,7 +252,7 @@ Public Class enex
     ''' being edited and returns to "Add Line". In both modes the line goes to the end of lst, not
     ''' back to its old position.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ' An empty result means no field has been changed since the window opened or since a
         ' parse.
         If result.Text = "" Then
@@ -304,7 +304,7 @@ Public Class enex
     ''' goes back into lst as OK would.
     ''' </summary>
     Private Sub lst_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lst.DoubleClick
-        If Button7.Text = "OK" Then Button5_Click(sender, e)
+        If Button7.Text = "OK" Then Button7_Click(sender, e)
         chk = True
         Dim I, J As Integer
         Dim s As String
@@ -637,7 +637,7 @@ Public Class enex
                         End If
                     End If
                 Next
-                ' Edit stays disabled while an edit is pending, until Button5_Click adds the line
+                ' Edit stays disabled while an edit is pending, until Button7_Click adds the line
                 ' back.
                 bedit.Enabled = False
                 Button7.Text = "OK"
@@ -702,7 +702,7 @@ Public Class enex
         End If
     End Sub
     ''' <summary>
-    ''' Setting SelectedItem or SelectedIndex raises ComboBox1_SelectedIndexChanged, which also sets
+    ''' Setting SelectedItem or SelectedIndex raises rexit_SelectedIndexChanged, which also sets
     ''' picture visibility. The visibility set here runs afterwards, so its picture choice is what
     ''' stays on screen.
     ''' </summary>
