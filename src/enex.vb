@@ -3,7 +3,7 @@
 ''' writes them back into iplmain.mText1 on close.
 ''' </summary>
 Public Class enex
-    Private enx, rote, rotex, skyid, roatation As Integer
+    Private enx, rotex, skyid, rotation As Integer
     Private nmbr, nmbre As Integer
     ''' <summary>
     ''' True while a list line is being split into the boxes. Every TextChanged handler rebuilds
@@ -107,8 +107,8 @@ Public Class enex
     End Sub
 
     ''' <summary>
-    ''' Sets roatation, which is the value the built line carries; the label text itself is never
-    ''' written. "Other" (index 4) leaves roatation as it is, and rexittxt_TextChanged sets it
+    ''' Sets rotation, which is the value the built line carries; the label text itself is never
+    ''' written. "Other" (index 4) leaves rotation as it is, and rexittxt_TextChanged sets it
     ''' instead.
     ''' </summary>
     Private Sub rexit_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rexit.SelectedIndexChanged
@@ -118,28 +118,28 @@ Public Class enex
             PictureBox10.Visible = False
             PictureBox5.Visible = False
             rexittxt.Visible = False
-            roatation = 180
+            rotation = 180
         ElseIf rexit.SelectedIndex = 1 Then
             PictureBox8.Visible = False
             PictureBox7.Visible = True
             PictureBox10.Visible = False
             PictureBox5.Visible = False
             rexittxt.Visible = False
-            roatation = 90
+            rotation = 90
         ElseIf rexit.SelectedIndex = 0 Then
             PictureBox8.Visible = False
             PictureBox7.Visible = False
             PictureBox10.Visible = True
             PictureBox5.Visible = False
             rexittxt.Visible = False
-            roatation = 0
+            rotation = 0
         ElseIf rexit.SelectedIndex = 3 Then
             PictureBox8.Visible = False
             PictureBox7.Visible = False
             PictureBox10.Visible = False
             PictureBox5.Visible = True
             rexittxt.Visible = False
-            roatation = 270
+            rotation = 270
         ElseIf rexit.SelectedIndex = 4 Then
             PictureBox8.Visible = False
             PictureBox7.Visible = False
@@ -148,10 +148,10 @@ Public Class enex
             rexittxt.Visible = True
             rexittxt.Focus()
         End If
-        ' The visibility and roatation updates above run even while chk is True. Only the rebuild
+        ' The visibility and rotation updates above run even while chk is True. Only the rebuild
         ' of result.Text waits.
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
@@ -383,7 +383,7 @@ Public Class enex
                         ' rotex is an Integer, so this text is converted implicitly, and a non-numeric
                         ' rotation field raises an exception here, caught below as in bedit_Click.
                         rotex = Mid(result.Text, k, s1)
-                        roationex()
+                        rotationex()
                         k = I + 1
                         J = J + 1
                     ElseIf J = 11 Then
@@ -588,7 +588,7 @@ Public Class enex
                         ElseIf J = 10 Then
                             s1 = I - k
                             rotex = Mid(result.Text, k, s1)
-                            roationex()
+                            rotationex()
                             k = I + 1
                             J = J + 1
                         ElseIf J = 11 Then
@@ -706,7 +706,7 @@ Public Class enex
     ''' picture visibility. The visibility set here runs afterwards, so its picture choice is what
     ''' stays on screen.
     ''' </summary>
-    Sub roationex()
+    Sub rotationex()
         If rotex = 0 Then
             rexit.SelectedItem = "0"
             PictureBox5.Visible = True
@@ -738,8 +738,8 @@ Public Class enex
         Else
             ' Any value other than 0, 90, 180 or 270 selects "Other" and shows the number in
             ' rexittxt. This runs while chk is True, so rexittxt_TextChanged does not rebuild the
-            ' line here, nor store the value; roatation is set here instead.
-            roatation = rotex
+            ' line here, nor store the value; rotation is set here instead.
+            rotation = rotex
             rexit.SelectedIndex = 4
             PictureBox5.Visible = False
             PictureBox10.Visible = False
@@ -796,7 +796,7 @@ Public Class enex
             skyid = 5
         End If
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
@@ -805,8 +805,8 @@ Public Class enex
             ' Val reads only the leading number, so "" gives 0 and "12abc" gives 12. Storing the
             ' Double result in an Integer rounds half to even: 44.5 becomes 44 and 45.5 becomes
             ' 46.
-            roatation = Val(rexittxt.Text)
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            rotation = Val(rexittxt.Text)
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
@@ -816,55 +816,55 @@ Public Class enex
             ' radenty, a fixed 8, xcord1, ycord1, zcord1, rotation, tno, type, nme, sky id, flag,
             ' timeon, timeof. Boxes never edited still hold their designer placeholder text, such
             ' as "X cord", and that text goes into the line unchanged.
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
 
     Private Sub ycord_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ycord.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub zcord_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zcord.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub radentx_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radentx.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub radenty_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radenty.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub renttxt_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles renttxt.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub xcord1_TextChanged( _
         ByVal sender As System.Object, ByVal e As System.EventArgs) Handles xcord1.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub ycord1_TextChanged( _
         ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ycord1.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
@@ -875,49 +875,49 @@ Public Class enex
     Private Sub zcord1_TextChanged( _
         ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zcord1.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub tno_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tno.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub type_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles type.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub nme_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nme.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub flag_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles flag.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub timeon_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timeon.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 
     Private Sub timeof_TextChanged( _
     ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timeof.TextChanged
         If chk = False Then
-            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + roatation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
+            result.Text = xcord.Text + ", " + ycord.Text + ", " + zcord.Text + ", " + renttxt.Text + ", " + radentx.Text + ", " + radenty.Text + ", 8, " + xcord1.Text + ", " + ycord1.Text + ", " + zcord1.Text + ", " + rotation.ToString + ", " + tno.Text + ", " + type.Text + ", " + nme.Text + ", " + skyid.ToString + ", " + flag.Text + ", " + timeon.Text + ", " + timeof.Text
         End If
     End Sub
 End Class
