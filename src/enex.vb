@@ -307,7 +307,7 @@ Public Class enex
         If Button7.Text = "OK" Then Button7_Click(sender, e)
         chk = True
         Dim I, J As Integer
-        Dim s As String
+        Dim s As Integer
         Dim s1 As Integer
         Dim z As String
         Dim k As Integer
@@ -519,7 +519,7 @@ Public Class enex
                 MsgBox("Please Select Line First.", MsgBoxStyle.Information)
             Else
                 Dim I, J As Integer
-                Dim s As String
+                Dim s As Integer
                 Dim s1 As Integer
                 Dim z As String
                 Dim k As Integer

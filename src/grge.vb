@@ -172,7 +172,7 @@ Public Class grge
                 MsgBox("Please Select Line First.", MsgBoxStyle.Information)
             Else
                 result.Text = lst.SelectedItem
-                Dim l As String = Len(result.Text)
+                Dim l As Integer = Len(result.Text)
                 Dim pos As Integer
                 For pos = 1 To l
 
@@ -330,7 +330,7 @@ Public Class grge
         ' copy.
         Try
             result.Text = lst.SelectedItem
-            Dim l As String = Len(result.Text)
+            Dim l As Integer = Len(result.Text)
             Dim pos As Integer
             For pos = 1 To l
 
