@@ -37,14 +37,14 @@ Public Class enex
                     Dim mText, nText As String
                     mText = ""
                     nText = ""
-                    ' List items are joined with Chr(10), while the header is separated from them
+                    ' List items are joined with vbLf, while the header is separated from them
                     ' with vbCr. No separator follows the last item, so it meets the existing line
                     ' break after the header.
                     For S1 As Integer = 0 To lst.Items.Count - 1
                         If S1 = lst.Items.Count - 1 Then
                             nText = nText + lst.Items(S1)
                         Else
-                            nText = nText + lst.Items(S1) & Chr(10)
+                            nText = nText + lst.Items(S1) & vbLf
                         End If
                     Next
                     ' "OK" means an edit is pending: bedit_Click removed that line from lst, and
@@ -72,7 +72,7 @@ Public Class enex
                 If S2 = lst.Items.Count - 1 Then
                     mText = mText + lst.Items(S2)
                 Else
-                    mText = mText + lst.Items(S2) & Chr(10)
+                    mText = mText + lst.Items(S2) & vbLf
                 End If
             Next
             If Button7.Text = "OK" Then

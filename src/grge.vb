@@ -44,7 +44,7 @@ Public Class grge
                         If a = lst.Items.Count - 1 Then
                             gtam += lst.Items(a)
                         Else
-                            gtam = gtam + lst.Items(a) & Chr(10)
+                            gtam = gtam + lst.Items(a) & vbLf
                         End If
 
                     Next
@@ -78,7 +78,7 @@ Public Class grge
                 If a = lst.Items.Count - 1 Then
                     gtam += lst.Items(a)
                 Else
-                    gtam = gtam + lst.Items(a) & Chr(10)
+                    gtam = gtam + lst.Items(a) & vbLf
                 End If
 
             Next
